@@ -28,7 +28,7 @@ Public Class frmMain
             Dim final As String
             lockextn = ".{645FF040-5081-101B-9F08-00AA002F954E}"
 
-            lockpart2 = Mid(Me.dirDir.Path, InStrRev(Me.dirDir.Path, "\") + 1, Len(Me.dirDir.Path))
+            lockpart2 = Mid(Me.dirDir.Path, InStrRev(Me.dirDir.Path, IO.Path.DirectorySeparatorChar) + 1, Len(Me.dirDir.Path))
             lockpart1 = Microsoft.VisualBasic.Left(Me.dirDir.Path, Len(Me.dirDir.Path) - Len(lockpart2))
             If UCase(Me.dirDir.Path) <> UCase(WindowsDirectory) And UCase(lockpart2) <> UCase("desktop") Then
 
@@ -67,7 +67,7 @@ Public Class frmMain
             Dim unlockpart2, strcurr As String
             Dim i As Integer
             strcurr = Me.dirDir.Path
-            lockpart2 = Mid(strcurr, InStrRev(strcurr, "\") + 1, Len(strcurr))
+            lockpart2 = Mid(strcurr, InStrRev(strcurr, IO.Path.DirectorySeparatorChar) + 1, Len(strcurr))
             unlockpart1 = Microsoft.VisualBasic.Left(lockpart2, InStr(lockpart2, ".{") - 1)
             unlockpart2 = Microsoft.VisualBasic.Left(strcurr, Len(strcurr) - Len(lockpart2))
             final = unlockpart2 + unlockpart1
