@@ -3,7 +3,7 @@ Public Class LockTests
 
     Private Const lockextn As String = ".{645FF040-5081-101B-9F08-00AA002F954E}"
     Private ReadOnly parent As String = IO.Path.Combine(IO.Path.GetTempPath(), IO.Path.GetRandomFileName())
-    Private ReadOnly before As String(,) = GetAllSettings("Folder", "Lock")
+    Private ReadOnly before As Dictionary(Of String, String) = Settings()
     Private ReadOnly form As New frmMain
 
     Public Sub New()
@@ -73,8 +73,8 @@ Public Class LockTests
         For Each s In Settings()
             DeleteSetting("Folder", "Lock", s.Key)
         Next
-        For i As Integer = 0 To If(before Is Nothing, -1, before.GetUpperBound(0))
-            SaveSetting("Folder", "Lock", before(i, 0), before(i, 1))
+        For Each s In before
+            SaveSetting("Folder", "Lock", s.Key, s.Value)
         Next
         If IO.Directory.Exists(parent) Then IO.Directory.Delete(parent, True)
     End Sub
