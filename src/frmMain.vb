@@ -35,6 +35,7 @@ Public Class frmMain
                 Dim strlockextn, strPass As String
                 strlockextn = Me.dirDir.Path + lockextn
                 strPass = InputBox("Enter Your Password")
+                If strPass = "" Then Exit Sub
                 globalfinal = ""
                 encryption(strPass)
                 strPass = globalfinal

@@ -36,6 +36,10 @@ Public Class LockTests
         Dim count As Integer = Secured()
         Dim known As Dictionary(Of String, String) = Settings()
 
+        Assert.Equal({"Enter Your Password"}, Answer(AddressOf form.btnLock.PerformClick, ""))
+        Assert.True(IO.Directory.Exists(path))
+        Assert.Equal(known, Settings())
+
         Assert.Equal({"Enter Your Password", "Folder has been locked."}, Answer(AddressOf form.btnLock.PerformClick, "secret"))
         Assert.False(IO.Directory.Exists(path))
         Assert.True(IO.Directory.Exists(path & lockextn))
