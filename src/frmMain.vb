@@ -112,7 +112,7 @@ Public Class frmMain
               FirstGradientColor, SecondGradientColor, 1.0F, False)
         e.Graphics.FillRectangle(MyLGB, New Rectangle(1, 0, _
         PanelHead.Width - 1, PanelHead.Height - 1))
-        e.Dispose()
+        MyLGB.Dispose()
     End Sub
 
     Private Sub LinkAbout_LinkClicked(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles LinkAbout.LinkClicked
