@@ -42,10 +42,10 @@ Public Class frmMain
                 globalfinal = ""
                 encryption(strlockextn)
                 strlockextn = globalfinal
-                SaveSetting("Folder", "Lock", strlockextn, strPass)
 
                 final = lockpart1 + lockpart2 + lockextn
                 Rename(Me.dirDir.Path, final)
+                SaveSetting("Folder", "Lock", strlockextn, strPass)
                 Me.dirDir.Path = lockpart1
 
                 currsecfolders = GetSetting("Folder", "Lock", "Current Secured", "0")
@@ -56,7 +56,7 @@ Public Class frmMain
                 MsgBox("Cann't be protected.", MsgBoxStyle.Information, "Security...")
             End If
         Catch
-            MsgBox("Double click to lock/Folder already locked.", MsgBoxStyle.Information, "Folder Lock")
+            MsgBox("Double click to lock/Folder already locked." + vbCrLf + Err.Description, MsgBoxStyle.Information, "Folder Lock")
         End Try
     End Sub
 
@@ -93,6 +93,8 @@ Public Class frmMain
                 MsgBox("Invalid Password", MsgBoxStyle.Critical)
             End If
 
+        Catch ex As IO.IOException
+            MsgBox(Err.Description, MsgBoxStyle.Information, "Folder Lock")
         Catch
             MsgBox("Double Click on the Folder.", MsgBoxStyle.Information, "Folder Lock")
         End Try
